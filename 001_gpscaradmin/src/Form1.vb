@@ -35,7 +35,7 @@ Public Class Form1
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn1")
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn2")
                         '打开加密数据库
-                        conn = New SQLiteConnection("Data Source=" & filestr & "debug\Appdata.db;Version=3;Password=<db-password>")
+                        conn = New SQLiteConnection("Data Source=" & Path.Combine(filestr, "debug", "appdata.db") & ";Version=3;Password=<db-password>")
                         Try
                             conn.Open()
                         Catch ex As Exception
@@ -268,7 +268,7 @@ Public Class Form1
             For i = 0 To ListView2.SelectedItems.Count - 1
                 Dim filename As String = apppath & "\linebak\" & ListView2.SelectedItems(i).Text
                 Try
-                    My.Computer.FileSystem.DeleteFile(filename, UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(filename, UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently, UICancelOption.ThrowException)
                 Catch ex As Exception
                 End Try
             Next
@@ -821,7 +821,7 @@ Public Class Form1
             For i = 0 To ListBox1.SelectedItems.Count - 1
                 Dim filename As String = apppath & "\update\" & ListBox1.SelectedItems(i) & ".ud"
                 Try
-                    My.Computer.FileSystem.DeleteFile(filename, UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(filename, UIOption.OnlyErrorDialogs, RecycleOption.DeletePermanently, UICancelOption.ThrowException)
                 Catch ex As Exception
                     MessageBox.Show("失败" & ex.Message)
                 End Try

@@ -1,0 +1,15 @@
+CREATE TABLE ver(ver TEXT, datas TEXT);
+CREATE TABLE line(a01 INTEGER PRIMARY KEY, linename TEXT, mood INTEGER);
+CREATE TABLE line_mx(a01 INTEGER, a0188 INTEGER, gps1 TEXT, gps2 TEXT, mood INTEGER, type TEXT, l_index INTEGER, gps3 TEXT, stgps TEXT, endgps TEXT, bz1 TEXT, bz2 TEXT, bz3 TEXT, bz4 TEXT, bz5 TEXT);
+CREATE TABLE site(a0188 INTEGER PRIMARY KEY, sitename TEXT, sitewav TEXT, b1 TEXT, sitebz TEXT, sitewavtype INTEGER);
+INSERT INTO ver VALUES('2.3', '2026-11-30');
+INSERT INTO site VALUES(1, '起步', 'qibu', '3', '开转向灯，鸣喇叭', 0);
+INSERT INTO site VALUES(2, '直线行驶', 'zhixian', '3', '保持直线', 0);
+INSERT INTO site VALUES(3, '靠边停车', 'tingche', '3', '', 1);
+INSERT INTO line VALUES(1, '东线', 2);
+INSERT INTO line VALUES(2, '西线', 2);
+INSERT INTO line_mx VALUES(1, 1, '116.3901', '39.9101', 1, '正常', 1, '0', '116.3900', '116.3902', '10', '0', '', '1', '0');
+INSERT INTO line_mx VALUES(1, 2, '116.3911', '39.9111', 1, '正常', 2, '0', '116.3910', '116.3912', '20', '0', '', '1', '0');
+INSERT INTO line_mx VALUES(1, 3, '116.3921', '39.9121', 1, '正常', 3, '0', '116.3920', '116.3922', '30', '0', '', '1', '0');
+INSERT INTO line_mx VALUES(2, 1, '116.4001', '39.9201', 1, '正常', 1, '0', '116.4000', '116.4002', '10', '0', '', '1', '0');
+INSERT INTO line_mx VALUES(2, 3, '116.4021', '39.9221', 1, '正常', 2, '0', '116.4020', '116.4022', '30', '0', '', '1', '0');
