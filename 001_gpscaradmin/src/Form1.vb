@@ -180,7 +180,7 @@ Public Class Form1
         Dim strarr() As String = Directory.GetFiles(apppath & "\linebak\")
         Dim i As Int16
         For i = 0 To strarr.Length - 1
-            ListView2.Items.Add(strarr(i).Split("\")(strarr(i).Split("\").Length - 1))
+            ListView2.Items.Add(strarr(i).Split("\"c, "/"c)(strarr(i).Split("\"c, "/"c).Length - 1))
         Next
     End Sub
     '显示机器路线
@@ -762,7 +762,7 @@ Public Class Form1
             Dim i As Int16
             Dim name() As String
             For i = 0 To strarr.Length - 1
-                name = strarr(i).Split("\")
+                name = strarr(i).Split("\"c, "/"c)
                 If name(name.Length - 1).Split(".")(1) = "ud" Then
                     ListBox1.Items.Add(name(name.Length - 1).Split(".")(0))
                 End If
@@ -833,7 +833,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
-        downfile("ftp://203.0.113.10/wwwroot/zennedex/sd/data/", apppath & "\update\", 0)
+        downfile("ftp://" & If(Environment.GetEnvironmentVariable("GPSCARADMIN_FTP"), "203.0.113.10") & "/wwwroot/zennedex/sd/data/", apppath & "\update\", 0)
         Button13_Click(sender, e)
     End Sub
 
@@ -856,7 +856,7 @@ Public Class Form1
                 My.Computer.Network.DownloadFile(uri, bstr & file_arr(file_arr.Length - 1), _
               "<ftp-user>", _
               "<ftp-password>", _
-                True, _
+                System.Type.GetType("Mono.Runtime") Is Nothing, _
                 100, _
                    True)
                 file_result = file_arr(file_arr.Length - 1)

@@ -45,15 +45,25 @@ Module Ui
         timer1.Start()
     End Sub
 
+    '回答打开文件对话框：在文件名框里填上 file，再点 Open
+    Function Choose(ByVal file As String) As Func(Of String)
+        Return Function()
+                   Dim dlg As Form = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Modal)
+                   dlg.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "OpenFileDialog1").Text = file
+                   Return "Open"
+               End Function
+    End Function
+
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso handled.Add(f) Then
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then Said.Add(text.GetValue(f))
                 Dim a As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
-                If TypeOf a Is Func(Of String) Then a = a()
-                Dim b As Button = Buttons(f).FirstOrDefault(Function(x) x.Text = a)
-                If b Is Nothing Then f.Close() Else b.PerformClick()
+                If TypeOf a Is [Delegate] Then a = CType(a, [Delegate]).DynamicInvoke()
+                '没有给出回答时点最后一个按钮（否、取消），测试不会停住
+                Dim b As Button = If(Buttons(f).FirstOrDefault(Function(x) x.Text = a), Buttons(f).Last())
+                b.PerformClick()
             End If
         Next
     End Sub
