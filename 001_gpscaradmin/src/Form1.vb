@@ -138,7 +138,12 @@ Public Class Form1
         End Try
     End Function
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Process.Start("http://www.veltetro.example")
+        If System.Type.GetType("Mono.Runtime") Is Nothing Then
+            Process.Start("http://www.veltetro.example")
+        Else
+            'Mono 找到 xdg-open 却不启动它，网址只能直接交给 xdg-open
+            Process.Start("xdg-open", "http://www.veltetro.example")
+        End If
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click

@@ -1,9 +1,18 @@
 Public Class DeviceTests
     <Fact>
-    Public Sub StartsDisconnectedWithoutDevice()
-        Dim f = Start(Nothing)
-        Assert.Equal("断开", f.Label2.Text)
-        f.Close()
+    Public Sub ProgramStartsDisconnectedWithoutDevice()
+        Plug(Nothing)
+        Dim shown As String = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim main As gpscaradmin.Form1 = Application.OpenForms.OfType(Of gpscaradmin.Form1)().Single()
+                               shown = main.Label2.Text
+                               main.Close()
+                           End Sub
+        t.Start()
+        Call New gpscaradmin.My.MyApplication().Run({})
+        Assert.Equal("断开", shown)
     End Sub
 
     <Fact>

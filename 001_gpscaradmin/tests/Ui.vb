@@ -56,7 +56,8 @@ Module Ui
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Modal AndAlso handled.Add(f) Then
+            '后台线程弹出的消息框可能还没放好按钮，等下一次
+            If f.Modal AndAlso Buttons(f).Any() AndAlso handled.Add(f) Then
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then Said.Add(text.GetValue(f))
                 Dim a As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
@@ -72,9 +73,10 @@ Module Ui
         Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Buttons))
     End Function
 
-    '等后台任务做完
+    '等后台任务做完（最多 30 秒）
     Sub Wait(ByVal f As gpscaradmin.Form1)
-        Do While f.BackgroundWorker1.IsBusy
+        Dim until As Date = Now.AddSeconds(30)
+        Do While f.BackgroundWorker1.IsBusy And Now < until
             Application.DoEvents()
         Loop
         Application.DoEvents()

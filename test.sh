@@ -1,0 +1,18 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests of both parts under Mono, with the stand-in servers.
+set -eu
+cd "$(dirname "$0")"
+dotnet build gpscaradmin.slnx -v q -nologo
+RUN=$(mktemp -d)
+. stubs/serve.sh
+for tests in 001_gpscaradmin/tests/bin/Debug/net48/gpscaradmin.Tests.dll 002_gpscaradmin/tests/bin/Debug/net48/downjd.Tests.dll; do
+  (cd "$(dirname "$tests")" && timeout 900 $X mono xunit.console.exe "$(basename "$tests")" -noshadow -xml "$RUN/$(basename "$tests").xml") || true
+done
+python3 - "$RUN"/*.Tests.dll.xml <<'PY'
+import sys, xml.etree.ElementTree as ET
+runs = [ET.parse(f).getroot().find("assembly") for f in sys.argv[1:]]
+passed = sum(int(a.get("passed")) for a in runs)
+failed = sum(int(a.get("failed")) + int(a.get("errors")) for a in runs) + 2 - len(runs)
+print(f"{passed} passed, {failed} failed")
+sys.exit(1 if failed else 0)
+PY
