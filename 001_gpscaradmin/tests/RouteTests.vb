@@ -20,14 +20,20 @@ Public Class RouteTests
         f.Close()
     End Sub
 
-    <Fact>
-    Public Sub RestoreBringsBackADeletedRoute()
+    '打开路线管理，只备份东线
+    Function BackedUpEast() As gpscaradmin.Form1
         Dim f = Start(Device())
         f.ToolStripButton2.PerformClick()
-        Dim before = f.runsqltb("select gps1, l_index, a0188 from line_mx where a01=1 order by l_index")
         f.ListView1.Items(1).Checked = False
         Answer("OK")
         f.Button2.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub RestoreBringsBackADeletedRoute()
+        Dim f = BackedUpEast()
+        Dim before = f.runsqltb("select gps1, l_index, a0188 from line_mx where a01=1 order by l_index")
         f.runsql("delete from line where a01=1")
         f.runsql("delete from line_mx where a01=1")
         f.ListView2.Items(0).Selected = True
@@ -46,11 +52,7 @@ Public Class RouteTests
 
     <Fact>
     Public Sub RestoreOfAnExistingRouteIsRefused()
-        Dim f = Start(Device())
-        f.ToolStripButton2.PerformClick()
-        f.ListView1.Items(1).Checked = False
-        Answer("OK")
-        f.Button2.PerformClick()
+        Dim f = BackedUpEast()
         f.ListView2.Items(0).Selected = True
         Answer("OK")
         f.Button3.PerformClick()
