@@ -5,6 +5,13 @@ Public Class SiteTests
         Return f
     End Function
 
+    '打开站点管理，点第二个站点
+    Function SecondSite() As gpscaradmin.Form1
+        Dim f = Open()
+        CType(f.FlowLayoutPanel1.Controls(1), Button).PerformClick()
+        Return f
+    End Function
+
     <Fact>
     Public Sub ListsOneButtonPerSite()
         Dim f = Open()
@@ -16,8 +23,7 @@ Public Class SiteTests
 
     <Fact>
     Public Sub SiteButtonShowsItsFields()
-        Dim f = Open()
-        CType(f.FlowLayoutPanel1.Controls(1), Button).PerformClick()
+        Dim f = SecondSite()
         Assert.Equal("2", f.Label15.Text)
         Assert.Equal("直线行驶", f.TextBox2.Text)
         Assert.Equal("zhixian", f.TextBox3.Text)
@@ -29,8 +35,7 @@ Public Class SiteTests
 
     <Fact>
     Public Sub SaveStoresTheSiteAndShowsTheNext()
-        Dim f = Open()
-        CType(f.FlowLayoutPanel1.Controls(1), Button).PerformClick()
+        Dim f = SecondSite()
         f.TextBox2.Text = "直线"
         f.TextBox3.Text = "zx"
         f.Button9.PerformClick()
@@ -46,8 +51,7 @@ Public Class SiteTests
 
     <Fact>
     Public Sub SaveWithEmptyNameChangesNothing()
-        Dim f = Open()
-        CType(f.FlowLayoutPanel1.Controls(1), Button).PerformClick()
+        Dim f = SecondSite()
         f.TextBox2.Text = ""
         Answer("OK")
         f.Button8.PerformClick()
