@@ -167,6 +167,7 @@ Public Class Form1
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Button1_Click(sender, e)
         If islink Then
+            TabControl1.Focus()
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage1)
             TabControl1.TabPages.Add(TabPage2)
@@ -212,6 +213,7 @@ Public Class Form1
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         Button1_Click(sender, e)
         If islink Then
+            TabControl1.Focus()
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage1)
             TabControl1.TabPages.Add(TabPage3)
@@ -224,6 +226,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        TabControl1.Focus()
         TabControl1.TabPages.Clear()
         TabControl1.TabPages.Add(TabPage1)
         TabControl1.SelectedTab = TabPage1
@@ -426,6 +429,7 @@ Public Class Form1
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Button1_Click(sender, e)
         If islink Then
+            TabControl1.Focus()
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage1)
             TabControl1.TabPages.Add(TabPage4)
@@ -616,6 +620,7 @@ Public Class Form1
         '复制机器
         Button1_Click(sender, e)
         If islink Then
+            TabControl1.Focus()
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage1)
             TabControl1.TabPages.Add(TabPage5)
@@ -885,6 +890,7 @@ Public Class Form1
     End Sub
 
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        TabControl1.Focus()
         TabControl1.TabPages.Clear()
         TabControl1.TabPages.Add(TabPage1)
         TabControl1.TabPages.Add(TabPage6)

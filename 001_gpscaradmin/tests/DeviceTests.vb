@@ -37,4 +37,20 @@ Public Class DeviceTests
         Assert.Equal("断开", f.Label2.Text)
         f.Close()
     End Sub
+
+    '焦点在当前页的控件上时，用工具栏换页（每一步经过不同的按钮）
+    <Fact>
+    Public Sub ToolbarSwitchesPagesWhileAControlInThePageHasFocus()
+        Dim f = Start(Device())
+        Dim steps As (c As Control, button As ToolStripButton, page As TabPage)() = {
+            (f.TextBox1, f.ToolStripButton5, f.TabPage4), (f.TextBox2, f.ToolStripButton6, f.TabPage5),
+            (f.Button10, f.ToolStripButton4, f.TabPage3), (f.ListBox1, f.ToolStripButton7, f.TabPage6),
+            (f.Button18, f.ToolStripButton1, f.TabPage1), (f.TextBox1, f.ToolStripButton2, f.TabPage2)}
+        For Each s In steps
+            f.ActiveControl = s.c
+            s.button.PerformClick()
+            Assert.Same(s.page, f.TabControl1.SelectedTab)
+        Next
+        f.Close()
+    End Sub
 End Class
