@@ -6,9 +6,10 @@ dotnet build gpscaradmin.slnx -v q -nologo
 RUN=$(mktemp -d)
 . stubs/serve.sh
 results=()
+# No app domain: Mono sometimes hangs or crashes while it unloads the test domain after the tests.
 for tests in 001_gpscaradmin/tests/bin/Debug/net48/gpscaradmin.Tests.dll 002_gpscaradmin/tests/bin/Debug/net48/downjd.Tests.dll; do
   results+=("$RUN/$(basename "$tests").xml")
-  (cd "$(dirname "$tests")" && timeout 900 $X mono xunit.console.exe "$(basename "$tests")" -noshadow -xml "${results[-1]}") || true
+  (cd "$(dirname "$tests")" && timeout 900 $X mono xunit.console.exe "$(basename "$tests")" -noshadow -appdomains denied -xml "${results[-1]}") || true
 done
 # A run that wrote no results (the runner crashed or timed out) counts as one failure.
 python3 - "${results[@]}" <<'PY'

@@ -8,6 +8,7 @@ Module Ui
     Private answers As New Queue(Of Object)
     Private handled As New HashSet(Of Form)
     Private timer1 As Windows.Forms.Timer
+    Private worked As New AutoResetEvent(False)
 
     '清空程序旁的文件夹，挂接 dev（Nothing 为不挂接），打开主窗体
     Function Start(ByVal dev As String) As gpscaradmin.Form1
@@ -19,6 +20,9 @@ Module Ui
         Next
         Plug(dev)
         Dim f As New gpscaradmin.Form1
+        '排在程序的 DoWork 之后：后台任务做完时发出信号
+        AddHandler f.BackgroundWorker1.DoWork, Sub() worked.Set()
+        worked.Reset()
         f.Show()
         Application.DoEvents()
         Return f
@@ -64,7 +68,8 @@ Module Ui
                 If TypeOf a Is [Delegate] Then a = CType(a, [Delegate]).DynamicInvoke()
                 '没有给出回答时点最后一个按钮（否、取消），测试不会停住
                 Dim b As Button = If(Buttons(f).FirstOrDefault(Function(x) x.Text = a), Buttons(f).Last())
-                b.PerformClick()
+                '在对话框自己的线程上点
+                b.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
             End If
         Next
     End Sub
@@ -73,9 +78,12 @@ Module Ui
         Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf Buttons))
     End Function
 
-    '等后台任务做完（最多 30 秒）
+    '等后台任务做完（最多 30 秒）。后台线程弹出消息框时主线程不处理消息：Mono 下两个线程同时画窗体会崩溃
     Sub Wait(ByVal f As gpscaradmin.Form1)
         Dim until As Date = Now.AddSeconds(30)
+        Do Until worked.WaitOne(20) Or Now > until
+            Tick(Nothing, Nothing)
+        Loop
         Do While f.BackgroundWorker1.IsBusy And Now < until
             Application.DoEvents()
         Loop
