@@ -2,7 +2,7 @@
 """Stand-in for the maker's FTP server of database upgrade files (Debian's python3-pyftpdlib).
 
 Serves a folder to the user and password written in Form1.downfile. A listing starts with the
-entries . and .., and its lines end in LF, as downfile expects.
+entries . and .., as downfile expects; its lines end in CR LF, as FTP's are.
 Usage: ftp.py FOLDER PORT   (listens on 127.0.0.1)
 """
 import sys
@@ -14,8 +14,7 @@ from pyftpdlib.servers import FTPServer
 
 class FS(AbstractedFS):
     def format_list(self, basedir, listing, ignore_err=True):
-        for line in super().format_list(basedir, [".", ".."] + listing, ignore_err):
-            yield line.replace(b"\r\n", b"\n")
+        return super().format_list(basedir, [".", ".."] + listing, ignore_err)
 
 
 folder, port = sys.argv[1], int(sys.argv[2])

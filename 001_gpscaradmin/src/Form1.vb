@@ -35,6 +35,7 @@ Public Class Form1
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn1")
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn2")
                         '打开加密数据库
+                        If conn IsNot Nothing Then conn.Close()
                         conn = New SQLiteConnection("Data Source=" & Path.Combine(filestr, "debug", "appdata.db") & ";Version=3;Password=<db-password>")
                         Try
                             conn.Open()
@@ -295,7 +296,7 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         '恢复 后台运行
-        If ListView2.SelectedItems.Count > 0 Then
+        If ListView2.SelectedItems.Count > 0 And Not BackgroundWorker1.IsBusy Then
             BackgroundWorker1.RunWorkerAsync(1)
 
         End If
@@ -340,7 +341,7 @@ Public Class Form1
                     newid = runsql2("select max(a01) from line")
                     newid += 1
                 End If
-                If runsql("insert into line(a01,linename,mood)values(@p0,@p1,2)", Trim(newid), Trim(onestr(1))) = "-1" Then
+                If runsql("insert into line(a01,linename,mood)values(@p0,@p1,2)", Trim(newid), Trim(onestr(1))) <> "1" Then
 
                     MessageBox.Show("路线新加失败，请重新添加", "", MessageBoxButtons.OK)
 
@@ -351,7 +352,7 @@ Public Class Form1
             End If
             If runsql("insert into line_mx(a01,a0188,gps1,gps2,mood,type,l_index,gps3,stgps,endgps,bz1,bz2,bz3,bz4,bz5)values(@p0,@p1,@p2,@p3,1,'正常',@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12) ", _
                       Trim(newid), Trim(onestr(19)), Trim(onestr(5)), Trim(onestr(6)), onestr(9), Trim(onestr(11)), Trim(onestr(12)), Trim(onestr(13)), _
-                      onestr(14), Trim(onestr(15)), Trim(onestr(16)), Trim(onestr(17)), Trim(onestr(18))) < 1 Then
+                      onestr(14), Trim(onestr(15)), Trim(onestr(16)), Trim(onestr(17)), Trim(onestr(18))) <> "1" Then
                 MessageBox.Show("失败" & strline(i))
             Else
 
@@ -364,7 +365,7 @@ Public Class Form1
     MessageBoxButtons.YesNo, MessageBoxIcon.Information, _
     MessageBoxDefaultButton.Button2) <> System.Windows.Forms.DialogResult.Yes Then
             ' 返回的信息
-        Else
+        ElseIf Not BackgroundWorker1.IsBusy Then
             BackgroundWorker1.RunWorkerAsync(0)
         End If
     End Sub
@@ -773,7 +774,7 @@ Public Class Form1
             Dim name() As String
             For i = 0 To strarr.Length - 1
                 name = strarr(i).Split("\"c, "/"c)
-                If name(name.Length - 1).Split(".")(1) = "ud" Then
+                If name(name.Length - 1).Split(".").ElementAtOrDefault(1) = "ud" Then
                     ListBox1.Items.Add(name(name.Length - 1).Split(".")(0))
                 End If
             Next
@@ -856,7 +857,8 @@ Public Class Form1
         Dim ftpResp As FtpWebResponse = CType(ftpReq.GetResponse, FtpWebResponse)
         Dim resp_Stream As IO.Stream = ftpResp.GetResponseStream
         Dim resp_reader As New IO.StreamReader(resp_Stream, System.Text.Encoding.Default)
-        Dim file_array() As String = resp_reader.ReadToEnd.Split(CChar(vbLf))
+        Dim file_array() As String = resp_reader.ReadToEnd.Replace(vbCr, "").Split(CChar(vbLf))
+        ftpResp.Close()
         Dim clientftp As New WebClient
         Dim i As Integer
         For i = 2 To file_array.Length - 2
@@ -909,7 +911,7 @@ Public Class Form1
         Try
             Dim newvar As String = "0"
             newvar = clientstr.DownloadString(New Uri(stripstr))
-            If newvar.Replace(".", "") > Label20.Text.Replace(".", "") Then
+            If New Version(newvar) > New Version(Label20.Text) Then
                 MessageBox.Show("有更新")
                 Shell(apppath & "\gpscaradminup.exe", AppWinStyle.MinimizedFocus, False)
 
@@ -964,7 +966,7 @@ Public Class Form1
         Try
             Dim newvar As String = "0"
             newvar = clientstr.DownloadString(New Uri(stripstr))
-            If newvar.Replace(".", "") > Label5.Text.Replace(".", "") Then
+            If New Version(newvar) > New Version(Label5.Text) Then
                 If MessageBox.Show("有更新文件是否更新", "更新", _
                MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then

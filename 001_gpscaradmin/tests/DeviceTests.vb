@@ -18,7 +18,10 @@ Public Class DeviceTests
     <Fact>
     Public Sub RefreshShowsDeviceIdAndVersions()
         Dim f = Start(Device())
+        Dim conn As Reflection.FieldInfo = GetType(gpscaradmin.Form1).GetField("conn", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim first As IDbConnection = conn.GetValue(f)
         f.Button1.PerformClick()
+        Assert.Equal(ConnectionState.Closed, first.State)
         Assert.Equal("连接", f.Label2.Text)
         Assert.Equal("E30001-A-B", f.TextBox1.Text)
         Assert.Equal("3.1.2.0", f.Label5.Text)

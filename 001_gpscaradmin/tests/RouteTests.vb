@@ -39,6 +39,8 @@ Public Class RouteTests
         f.ListView2.Items(0).Selected = True
         Answer()
         f.Button3.PerformClick()
+        '恢复还没做完时再点一次
+        f.Button3.PerformClick()
         Wait(f)
         Assert.Empty(Said)
         Assert.Equal("恢复完成", f.ToolStripStatusLabel1.Text)
@@ -47,6 +49,22 @@ Public Class RouteTests
         Dim after = f.runsqltb("select gps1, l_index, a0188 from line_mx where a01=@p0 order by l_index", a01)
         Assert.Equal(before.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)),
                      after.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
+        f.Close()
+    End Sub
+
+    '设备上旧的数据库：两张表都少一列，插入失败
+    <Fact>
+    Public Sub RestoreReportsRowsThatCannotBeInserted()
+        Dim f = BackedUpEast()
+        f.runsql("delete from line where a01=1")
+        f.runsql("alter table line drop column mood")
+        f.runsql("alter table line_mx drop column bz5")
+        f.ListView2.Items(0).Selected = True
+        Answer()
+        f.Button3.PerformClick()
+        Wait(f)
+        Assert.Equal(3, Said.Where(Function(s) s = "路线新加失败，请重新添加").Count())
+        Assert.Equal(3, Said.Where(Function(s) s.StartsWith("失败")).Count())
         f.Close()
     End Sub
 
