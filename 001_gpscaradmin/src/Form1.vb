@@ -12,8 +12,7 @@ Public Class Form1
     Dim clientstr As New WebClient
     Dim clientfile As New WebClient
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim ndstr As String
-        ndstr = c1.getyd()
+        Dim ndstr As String = c1.getyd()
         islink = False
         If ndstr <> "" Then
             Dim strarr() As String = ndstr.Split("|")
@@ -193,8 +192,7 @@ Public Class Form1
     '显示机器路线
     Public Sub showline()
         ListView1.Items.Clear()
-        Dim tb As DataTable = New DataTable
-        tb = runsqltb("select * from line")
+        Dim tb As DataTable = runsqltb("select * from line")
         If tb.Rows.Count > 0 Then
             Dim i As Int16
             For i = 0 To tb.Rows.Count - 1
@@ -504,9 +502,7 @@ Public Class Form1
         Dim jx_t As Int16 = 0
         Dim nx As Int16 = 0
         Dim sl As Int16 = 0
-        Dim zz As Integer = bt_w
-        Dim tt As Int16
-        tt = CInt(panl.Width / (bt_w + jx_w * 2))
+        Dim tt As Int16 = CInt(panl.Width / (bt_w + jx_w * 2))
 
         For i = 0 To buton.Count - 1
 
@@ -538,8 +534,7 @@ Public Class Form1
     End Sub
     Sub show_site(ByVal ee As String)
 
-        Dim tb As New DataTable
-        tb = runsqltb("SELECT  a0188,sitename,sitewav,b1,sitebz,sitewavtype from site WHERE  a0188=@p0 ", ee)
+        Dim tb As DataTable = runsqltb("SELECT  a0188,sitename,sitewav,b1,sitebz,sitewavtype from site WHERE  a0188=@p0 ", ee)
 
         If tb.Rows.Count < 1 Then
             TextBox2.Text = ""
@@ -593,7 +588,7 @@ Public Class Form1
         ElseIf Button9.Text = "科目三" Then
             k2k3 = 3
         End If
-        Dim sitewavtype As Byte = Nothing
+        Dim sitewavtype As Byte
         If Button7.Text = "按文字播报" Then
             sitewavtype = 1
         Else
@@ -849,9 +844,8 @@ Public Class Form1
     End Sub
 
     Function downfile(ByVal sstr As String, ByVal bstr As String, ByVal type As Int16) As Object
-        Dim ftpReq As FtpWebRequest = Nothing
         Dim file_result As String = ""
-        ftpReq = CType(WebRequest.Create(sstr), FtpWebRequest)
+        Dim ftpReq As FtpWebRequest = CType(WebRequest.Create(sstr), FtpWebRequest)
         ftpReq.Method = WebRequestMethods.Ftp.ListDirectoryDetails
         ftpReq.Credentials = New Net.NetworkCredential("<ftp-user>", "<ftp-password>")
         Dim ftpResp As FtpWebResponse = CType(ftpReq.GetResponse, FtpWebResponse)
@@ -859,7 +853,6 @@ Public Class Form1
         Dim resp_reader As New IO.StreamReader(resp_Stream, System.Text.Encoding.Default)
         Dim file_array() As String = resp_reader.ReadToEnd.Replace(vbCr, "").Split(CChar(vbLf))
         ftpResp.Close()
-        Dim clientftp As New WebClient
         Dim i As Integer
         For i = 2 To file_array.Length - 2
             Dim file_arr() As String = file_array(i).Split(" ")
@@ -903,14 +896,12 @@ Public Class Form1
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Button18.Text = "正在检查"
         Dim stripstr As String = "http://www.evterix.example/kbsupdate/kbsadmin/var.txt"
-        Dim getstr As String = ""
         If clientstr.IsBusy Then
             clientstr.CancelAsync()
             Exit Sub
         End If
         Try
-            Dim newvar As String = "0"
-            newvar = clientstr.DownloadString(New Uri(stripstr))
+            Dim newvar As String = clientstr.DownloadString(New Uri(stripstr))
             If New Version(newvar) > New Version(Label20.Text) Then
                 MessageBox.Show("有更新")
                 Shell(apppath & "\gpscaradminup.exe", AppWinStyle.MinimizedFocus, False)
@@ -935,7 +926,6 @@ Public Class Form1
         If islink Then
             If TextBox5.Text <> "" Then
                 Dim id As String = CStr(Me.DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn"))
-                Dim i As Int16
                 Try
                     conn.ChangePassword("<db-key-prefix>" + id)
                     MessageBox.Show("成功！")
@@ -958,14 +948,12 @@ Public Class Form1
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
 
         Dim stripstr As String = "http://www.evterix.example/kbsupdate/s3/upfile/var.txt"
-        Dim getstr As String = ""
         If clientstr.IsBusy Then
             clientstr.CancelAsync()
             Exit Sub
         End If
         Try
-            Dim newvar As String = "0"
-            newvar = clientstr.DownloadString(New Uri(stripstr))
+            Dim newvar As String = clientstr.DownloadString(New Uri(stripstr))
             If New Version(newvar) > New Version(Label5.Text) Then
                 If MessageBox.Show("有更新文件是否更新", "更新", _
                MessageBoxButtons.YesNo, MessageBoxIcon.Question, _

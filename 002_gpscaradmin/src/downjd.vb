@@ -57,8 +57,6 @@ Public Class downjd
     Private Sub downjd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler client.DownloadProgressChanged, AddressOf webClient_DownloadProgressChanged
         AddHandler client.DownloadFileCompleted, AddressOf webClient_DownloadFileCompleted
-        Dim savepath As String
-        savepath = ""
         ' Label3 still holds its designer text when no web address was supplied, so the form
         ' closes as cancelled.
         If Label3.Text = "下载网址" Then
