@@ -29,7 +29,7 @@ Public Class Form1
                             Me.Label5.Text = "未检测到"
                         End Try
                         Me.Label2.Text = "连接"
-                        Me.TextBox1.Text = CStr(Me.DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_id"))
+                        Me.TextBox1.Text = Me.DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_id")
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn")
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn1")
                         Me.TextBox1.Text += DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn2")
@@ -41,7 +41,7 @@ Public Class Form1
                         Catch ex As Exception
                             MessageBox.Show("打开失败")
                         End Try
-                        Label7.Text = CStr(runsql2("select ver from ver") & "  ")
+                        Label7.Text = runsql2("select ver from ver") & "  "
                         Label7.Text += runsql2("select datas from ver").ToString
 
                     End If
@@ -82,7 +82,6 @@ Public Class Form1
 
     Public Function runsql(ByVal str As String) As Object
         Dim cmd As New SQLiteCommand(str, conn)
-        cmd.CommandText = str
         Try
             runsql = cmd.ExecuteNonQuery
         Catch ex As Exception
@@ -122,7 +121,6 @@ Public Class Form1
 
     Public Function runsql2(ByVal str As String) As Object
         Dim cmd As New SQLiteCommand(str, conn)
-        cmd.CommandText = str
         Try
             runsql2 = cmd.ExecuteScalar
         Catch ex As Exception
@@ -309,7 +307,7 @@ Public Class Form1
             ToolStripProgressBar1.Value = i
             Dim fil As String = apppath & "\linebak\" & ListView2.SelectedItems(i).Text
             lin = ListView2.SelectedItems(i).Text.Split("_")(1)
-            If runsql2("select linename from line where linename=@p0", Trim(lin.ToString)) = "" Then
+            If runsql2("select linename from line where linename=@p0", Trim(lin)) = "" Then
                 ToolStripStatusLabel1.Text = "恢复" & lin
                 rline(fil)
             Else
@@ -925,7 +923,7 @@ Public Class Form1
         Button1_Click(sender, e)
         If islink Then
             If TextBox5.Text <> "" Then
-                Dim id As String = CStr(Me.DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn"))
+                Dim id As String = Me.DynamicCall(filestr & "debug\gpsdll.dll", "gpsdll.Class_id", "get_sn")
                 Try
                     conn.ChangePassword("<db-key-prefix>" + id)
                     MessageBox.Show("成功！")
