@@ -58,14 +58,14 @@ Public Class Form1
 
     Public Function DynamicCall(ByVal DLLName As String, ByVal SpaceClass As Object, ByVal FunctionName As String) As Object
 
-        Dim dllFun As System.Reflection.Assembly = System.Reflection.Assembly.LoadFrom(DLLName)
+        Dim dllAssembly As System.Reflection.Assembly = System.Reflection.Assembly.LoadFrom(DLLName)
 
-        Dim dllType As Type = dllFun.GetType(SpaceClass)
+        Dim dllType As Type = dllAssembly.GetType(SpaceClass)
         Dim obj As Object = Activator.CreateInstance(dllType)
 
-        Dim RcuInfo As System.Reflection.MethodInfo = dllType.GetMethod(FunctionName)
+        Dim dllMethod As System.Reflection.MethodInfo = dllType.GetMethod(FunctionName)
         Try
-            Return RcuInfo.Invoke(obj, New Object() {""})
+            Return dllMethod.Invoke(obj, New Object() {""})
         Catch ex As Exception
             Return ""
         End Try
@@ -231,9 +231,9 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         '路线备份
-        Dim iii As Int16
-        For iii = 0 To ListView1.Items.Count - 1
-            If ListView1.Items(iii).Checked = True Then
+        Dim i As Int16
+        For i = 0 To ListView1.Items.Count - 1
+            If ListView1.Items(i).Checked = True Then
                 Dim mxstr As String = "SELECT   line.a01, line.linename, line.mood, site.sitename, site.sitewav, line_mx.gps1, line_mx.gps2, "
                 mxstr += "  line_mx.mood AS mx_mood, line_mx.type,line_mx.l_index,site.a0188,line_mx.gps3,line_mx.stgps,line_mx.endgps,line_mx.bz1,line_mx.bz2,line_mx.bz3,line_mx.bz4,line_mx.bz5,line_mx.a0188"
                 mxstr += " FROM      line_mx INNER JOIN"
@@ -241,7 +241,7 @@ Public Class Form1
                 mxstr += "    site ON line_mx.a0188 = site.a0188 "
                 mxstr += "where line.a01=@p0 order by line_mx.l_index"
 
-                linebak(CShort(ListView1.Items(iii).Name), ListView1.Items(iii).Text, runsqltb(mxstr, CLng(ListView1.Items(iii).Name)))
+                linebak(CShort(ListView1.Items(i).Name), ListView1.Items(i).Text, runsqltb(mxstr, CLng(ListView1.Items(i).Name)))
             End If
 
         Next
@@ -530,9 +530,9 @@ Public Class Form1
         show_site(Label15.Text)
 
     End Sub
-    Sub show_site(ByVal ee As String)
+    Sub show_site(ByVal a0188 As String)
 
-        Dim tb As DataTable = runsqltb("SELECT  a0188,sitename,sitewav,b1,sitebz,sitewavtype from site WHERE  a0188=@p0 ", ee)
+        Dim tb As DataTable = runsqltb("SELECT  a0188,sitename,sitewav,b1,sitebz,sitewavtype from site WHERE  a0188=@p0 ", a0188)
 
         If tb.Rows.Count < 1 Then
             TextBox2.Text = ""
@@ -893,13 +893,13 @@ Public Class Form1
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Button18.Text = "正在检查"
-        Dim stripstr As String = "http://www.evterix.example/kbsupdate/kbsadmin/var.txt"
+        Dim urlstr As String = "http://www.evterix.example/kbsupdate/kbsadmin/var.txt"
         If clientstr.IsBusy Then
             clientstr.CancelAsync()
             Exit Sub
         End If
         Try
-            Dim newvar As String = clientstr.DownloadString(New Uri(stripstr))
+            Dim newvar As String = clientstr.DownloadString(New Uri(urlstr))
             If New Version(newvar) > New Version(Label20.Text) Then
                 MessageBox.Show("有更新")
                 Shell(apppath & "\gpscaradminup.exe", AppWinStyle.MinimizedFocus, False)
@@ -945,18 +945,18 @@ Public Class Form1
 
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
 
-        Dim stripstr As String = "http://www.evterix.example/kbsupdate/s3/upfile/var.txt"
+        Dim urlstr As String = "http://www.evterix.example/kbsupdate/s3/upfile/var.txt"
         If clientstr.IsBusy Then
             clientstr.CancelAsync()
             Exit Sub
         End If
         Try
-            Dim newvar As String = clientstr.DownloadString(New Uri(stripstr))
+            Dim newvar As String = clientstr.DownloadString(New Uri(urlstr))
             If New Version(newvar) > New Version(Label5.Text) Then
                 If MessageBox.Show("有更新文件是否更新", "更新", _
                MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
-                    stripstr = "http://www.evterix.example/kbsupdate/s3/upfile/s3up.zip"
+                    urlstr = "http://www.evterix.example/kbsupdate/s3/upfile/s3up.zip"
                     Button16.Text = "下载中"
 
                     If clientfile.IsBusy Then
@@ -969,7 +969,7 @@ Public Class Form1
                     End If
 
                     Try
-                        clientfile.DownloadFile(New Uri(stripstr), savefile)
+                        clientfile.DownloadFile(New Uri(urlstr), savefile)
                         Button16.Text = "解压中"
                         yashuzip.FastExtractZip(savefile, Me.filestr & "debug\", "", Nothing)
                         Button16.Text = "程序更新"
